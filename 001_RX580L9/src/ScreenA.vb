@@ -1,0 +1,42 @@
+Public Class ScreenA
+    ''' <summary>
+    ''' Set all four before Show, because Load reads them only once.
+    ''' </summary>
+    Public Screen_W As Integer
+    Public Screen_H As Integer
+    Public Screen_X As Integer
+    Public Screen_Y As Integer
+
+    Private Sub ScreenA_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        '顯示器
+        Me.Size = New Size(Screen_W, Screen_H)
+        Me.Location = New Point(Screen_X, Screen_Y)
+
+        ' The Double division is rounded to an Integer, so 1920 / 3 = 640.
+        Dim Ave As Integer : Ave = Screen_W / 3
+
+        Dim MainH As Integer
+        If Ave > Screen_H Then MainH = Screen_H Else MainH = Screen_W
+
+        ' For 1920x1080, Ave 640 is not above 1080, so MainH is 1920 and the fonts use 320 points.
+        If MainH < 800 Then
+            lb_3.Font = New System.Drawing.Font("Microsoft YaHei", 200.0!, System.Drawing.FontStyle.Bold)
+            lb_2.Font = New System.Drawing.Font("Microsoft YaHei", 200.0!, System.Drawing.FontStyle.Bold)
+            lb_1.Font = New System.Drawing.Font("Microsoft YaHei", 200.0!, System.Drawing.FontStyle.Bold)
+        Else
+            lb_3.Font = New System.Drawing.Font("Microsoft YaHei", 320.0!, System.Drawing.FontStyle.Bold)
+            lb_2.Font = New System.Drawing.Font("Microsoft YaHei", 320.0!, System.Drawing.FontStyle.Bold)
+            lb_1.Font = New System.Drawing.Font("Microsoft YaHei", 320.0!, System.Drawing.FontStyle.Bold)
+        End If
+
+        ' Read only after the font change, since AutoSize resizes the labels; lb_3's size is used
+        ' for all three.
+        Dim Lab_W As Integer = lb_3.Width
+        Dim Lab_H As Integer = lb_3.Height
+        lb_3.Location = New Point(CInt(Ave / 2 - Lab_W / 2), CInt(Screen_H / 2 - Lab_H / 2))
+        lb_2.Location = New Point(CInt(Ave / 2 - Lab_W / 2 + Ave), CInt(Screen_H / 2 - Lab_H / 2))
+        lb_1.Location = New Point(CInt(Ave / 2 - Lab_W / 2 + Ave + Ave), CInt(Screen_H / 2 - Lab_H / 2))
+  
+    End Sub
+End Class
