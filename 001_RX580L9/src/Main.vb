@@ -66,13 +66,10 @@ Public Class Main
 
     Private Sub Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim Strb As String = ""
-        Dim Str_len As Integer
-        Strb = Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase.ToString)
-        Str_len = Strb.Length()
-        ' CodeBase is a URI, so GetDirectoryName leaves the six characters "file:\" in front of
-        ' the drive, and they are cut here. A path without that prefix would lose its first six
-        ' characters instead.
-        Str_MainPath = Strb.Substring(6, Str_len - 6)
+        ' CodeBase is a URI. Its LocalPath is the absolute path of the .exe, on Windows
+        ' ("C:\dir\RX580L9.exe") and under Mono ("/dir/RX580L9.exe") alike.
+        Strb = Path.GetDirectoryName(New Uri(Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase).LocalPath)
+        Str_MainPath = Strb
         LabBlock1.BorderStyle = BorderStyle.None
         LabBlock1.Text = ""
         LabBlock2.BorderStyle = BorderStyle.None
@@ -228,7 +225,7 @@ Public Class Main
 
                 End Select
                 myStartInfo.FileName = Str_MainPath & "\binrc\gdisx.exe"
-                myStartInfo.Arguments = ("over " & file_path)
+                myStartInfo.Arguments = ("over """ & file_path & """")
                 myStartInfo.WindowStyle = ProcessWindowStyle.Hidden
                 myProc = Process.Start(myStartInfo)
                 ' After 20 s the tool is killed and the handler returns. resfile.txt stays on
@@ -268,7 +265,7 @@ Public Class Main
                 sArray(2) = "TimingStandard    16"
                 IO.File.WriteAllLines(Str_MainPath & "\binrc\OverDel_file.txt", sArray)
                 myStartInfo.FileName = Str_MainPath & "\binrc\gdisx.exe"
-                myStartInfo.Arguments = ("over " & Str_MainPath & "\binrc\OverDel_file.txt")
+                myStartInfo.Arguments = ("over """ & Str_MainPath & "\binrc\OverDel_file.txt""")
                 myStartInfo.WindowStyle = ProcessWindowStyle.Hidden
                 myProc = Process.Start(myStartInfo)
 
@@ -696,7 +693,7 @@ Public Class Main
         Dim dif_data As Integer
 
         myStartInfo.FileName = Str_MainPath & "\binrc\gdisx.exe"
-        myStartInfo.Arguments = ("get " & Str_MainPath & "\binrc\get_file.txt")
+        myStartInfo.Arguments = ("get """ & Str_MainPath & "\binrc\get_file.txt""")
         myStartInfo.WindowStyle = ProcessWindowStyle.Hidden
         myProc = Process.Start(myStartInfo)
         ' Waits at most 20 s for the tool. A timeout or a missing output file ends the whole
@@ -727,22 +724,22 @@ Public Class Main
             bb = CInt(AMDGet_STR(dif_data + 8).Substring(16, adap_num - 16))
             If bb <> -1 Then
                 adap_num = AMDGet_STR(dif_data).Length
-                ' Values are stored at record position i, not at AMDScreen_Len, so a dropped
-                ' record leaves its slot with its previous value. Offsets used: 0 adapter, 1
-                ' display, 2 width, 3 height, 6 X, 7 Y, 8 orientation.
-                AMD_Adapindx(i) = CInt(AMDGet_STR(dif_data).Substring(16, adap_num - 16))
+                ' Values are stored at the next free slot, AMDScreen_Len, so the kept records
+                ' fill slots 0..AMDScreen_Len-1 with no gap where a record was dropped. Offsets
+                ' used: 0 adapter, 1 display, 2 width, 3 height, 6 X, 7 Y, 8 orientation.
+                AMD_Adapindx(AMDScreen_Len) = CInt(AMDGet_STR(dif_data).Substring(16, adap_num - 16))
                 adap_num = AMDGet_STR(dif_data + 1).Length
-                AMD_Disindex(i) = CInt(AMDGet_STR(dif_data + 1).Substring(16, adap_num - 16))
+                AMD_Disindex(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 1).Substring(16, adap_num - 16))
                 adap_num = AMDGet_STR(dif_data + 2).Length
-                AMD_Width(i) = CInt(AMDGet_STR(dif_data + 2).Substring(16, adap_num - 16))
+                AMD_Width(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 2).Substring(16, adap_num - 16))
                 adap_num = AMDGet_STR(dif_data + 3).Length
-                AMD_Height(i) = CInt(AMDGet_STR(dif_data + 3).Substring(16, adap_num - 16))
+                AMD_Height(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 3).Substring(16, adap_num - 16))
                 adap_num = AMDGet_STR(dif_data + 6).Length
-                AMD_Xpos(i) = CInt(AMDGet_STR(dif_data + 6).Substring(16, adap_num - 16))
+                AMD_Xpos(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 6).Substring(16, adap_num - 16))
                 adap_num = AMDGet_STR(dif_data + 7).Length
-                AMD_Ypos(i) = CInt(AMDGet_STR(dif_data + 7).Substring(16, adap_num - 16))
+                AMD_Ypos(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 7).Substring(16, adap_num - 16))
                 adap_num = AMDGet_STR(dif_data + 8).Length
-                AMD_Orient(i) = CInt(AMDGet_STR(dif_data + 8).Substring(16, adap_num - 16))
+                AMD_Orient(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 8).Substring(16, adap_num - 16))
                 AMDScreen_Len = AMDScreen_Len + 1
             End If
 
@@ -760,7 +757,7 @@ Public Class Main
         Dim myStartInfo As New ProcessStartInfo
 
         myStartInfo.FileName = Str_MainPath & "\binrc\gdisx.exe"
-        myStartInfo.Arguments = ("list " & Str_MainPath & "\binrc\List_file.txt")
+        myStartInfo.Arguments = ("list """ & Str_MainPath & "\binrc\List_file.txt""")
         myStartInfo.WindowStyle = ProcessWindowStyle.Hidden
         myProc = Process.Start(myStartInfo)
         If Not myProc.WaitForExit(20000) Then
@@ -792,7 +789,7 @@ Public Class Main
         Dim myStartInfo As New ProcessStartInfo
 
         myStartInfo.FileName = Str_MainPath & "\binrc\gdisx.exe"
-        myStartInfo.Arguments = ("bios " & Str_MainPath & "\binrc\binfo.txt")
+        myStartInfo.Arguments = ("bios """ & Str_MainPath & "\binrc\binfo.txt""")
         myStartInfo.WindowStyle = ProcessWindowStyle.Hidden
         myProc = Process.Start(myStartInfo)
         If Not myProc.WaitForExit(20000) Then
