@@ -16,7 +16,7 @@ Module Ui
         Environment.CurrentDirectory = Folder
     End Sub
 
-    Function CardLines(Optional kind As String = "", Optional of001 As Boolean = True) As String()
+    Function CardLines(kind As String, Optional of001 As Boolean = True) As String()
         Return File.ReadAllLines(Path.Combine(Folder, If(of001, "binrc", ""), "card.txt")).Where(Function(l) l.StartsWith(kind)).ToArray()
     End Function
 
@@ -26,7 +26,7 @@ Module Ui
         Dim own As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(o) Not own.Contains(o) AndAlso o.Modal).ToList()
+                               For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(o) Not own.Contains(o) AndAlso o.Modal AndAlso o.Visible).ToList()
                                    captions.Add(f.Text)
                                    If look IsNot Nothing Then look(f)
                                    f.Close()
