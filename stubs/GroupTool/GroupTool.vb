@@ -13,14 +13,17 @@ Module GroupTool
     End Function
 
     Sub Work(command As String)
-        Dim m As Match
-        Dim c As Card
-        If Regex.IsMatch(command, "^e\d+,\d+,\d+ +m\d+(,\d+)*$") Then
-            m = Regex.Match(command, "^e(\d+),(\d+),(\d+) +m(.*)$")
-            c = New Card()
-            Dim g As New CardGroup With {.Adapter = CInt(m.Groups(1).Value), .Rows = CInt(m.Groups(2).Value),
-                .Columns = CInt(m.Groups(3).Value), .Members = New List(Of CardDisplay)}
-            Dim members() As String = m.Groups(4).Value.Split(","c)
+        Dim group As Match = Regex.Match(command, "^e(\d+),(\d+),(\d+) +m(\d+(?:,\d+)*)$")
+        Dim size As Match = Regex.Match(command, "^s(\d+) +x(\d+) +y(\d+)$")
+        Dim ungroup As Match = Regex.Match(command, "^d(\d+)$")
+        If Not (group.Success OrElse size.Success OrElse ungroup.Success) Then
+            Throw New CardException("usage: e<adapter>,<rows>,<columns> m<display>,... | s<n> x<width> y<height> | d<adapter>")
+        End If
+        Dim c As New Card()
+        If group.Success Then
+            Dim g As New CardGroup With {.Adapter = CInt(group.Groups(1).Value), .Rows = CInt(group.Groups(2).Value),
+                .Columns = CInt(group.Groups(3).Value), .Members = New List(Of CardDisplay)}
+            Dim members() As String = group.Groups(4).Value.Split(","c)
             If members.Length <> g.Rows * g.Columns Then
                 Throw New CardException(g.Rows & " x " & g.Columns & " takes " & g.Rows * g.Columns & " displays, not " & members.Length)
             End If
@@ -32,23 +35,16 @@ Module GroupTool
             Next
             c.Groups.RemoveAll(Function(o) o.Adapter = g.Adapter)
             c.Groups.Add(g)
-        ElseIf Regex.IsMatch(command, "^s\d+ +x\d+ +y\d+$") Then
-            m = Regex.Match(command, "^s(\d+) +x(\d+) +y(\d+)$")
-            c = New Card()
-            Dim n As Integer = CInt(m.Groups(1).Value)
+        ElseIf size.Success Then
+            Dim n As Integer = CInt(size.Groups(1).Value)
             Dim reported As List(Of CardDisplay) = c.Reported()
             If n >= reported.Count Then Throw New CardException("the card reports " & reported.Count & " displays, so there is no display " & n)
             Dim d As CardDisplay = c.Find(reported(n).Adapter, reported(n).Index)
             If c.GroupOf(d) IsNot Nothing Then Throw New CardException("display " & n & " is a group: remove the group first")
-            d.Width = CInt(m.Groups(2).Value)
-            d.Height = CInt(m.Groups(3).Value)
-        ElseIf Regex.IsMatch(command, "^d\d+$") Then
-            c = New Card()
-            If c.Groups.RemoveAll(Function(o) o.Adapter = CInt(command.Substring(1))) = 0 Then
-                Throw New CardException("adapter " & command.Substring(1) & " has no group")
-            End If
-        Else
-            Throw New CardException("usage: e<adapter>,<rows>,<columns> m<display>,... | s<n> x<width> y<height> | d<adapter>")
+            d.Width = CInt(size.Groups(2).Value)
+            d.Height = CInt(size.Groups(3).Value)
+        ElseIf c.Groups.RemoveAll(Function(o) o.Adapter = CInt(ungroup.Groups(1).Value)) = 0 Then
+            Throw New CardException("adapter " & ungroup.Groups(1).Value & " has no group")
         End If
         c.Save()
     End Sub
