@@ -1,18 +1,15 @@
-Imports System.Collections.Generic
-Imports System.Reflection
-
-''' <summary>What the tests share: the card file they write, and driving the forms.</summary>
+' What the tests share: the card file that they write, and driving the forms as a user does.
 Module Ui
     Public ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
-    Public ReadOnly DefaultDisplays() As String = {"display 0 8 1280 800 0 0 1", "display 0 0 1280 800 1280 0 1", "display 0 4 1280 800 2560 0 1"}
-    Public Const Bios As String = "bios 0 AdapterIndex 0|bios 0 PartNumber 0|bios 0 Version 0|bios 0 Name test|bios 0 Date 2019/06/09 23:11"
+    Public ReadOnly Three() As String = {"display 0 8 1280 800 0 0 1", "display 0 0 1280 800 1280 0 1", "display 0 4 1280 800 2560 0 1"}
+    Public ReadOnly Timings800() As String = {8, 0, 4}.Select(Function(d) "timing 0 " & d & " 8 0 60 3840 800 4108 4240 3840 3912 128 831 800 803 6 21141 0 0 0 0").ToArray()
 
-    ''' <summary>Writes the card file of 001 (binrc\card.txt) and 002 (card.txt) alike.</summary>
+    ' Writes the card of 001 (binrc\card.txt) and of 002 (card.txt, in the current folder).
     Sub WriteCard(ParamArray lines() As String)
-        Dim all As String() = lines.Concat(Bios.Split("|"c)).ToArray()
+        lines = lines.Concat({"bios 0 A 0", "bios 0 B 0", "bios 0 C 0", "bios 0 D 0", "bios 0 Date 2019/06/09 23:11"}).ToArray()
         Directory.CreateDirectory(Path.Combine(Folder, "binrc"))
-        File.WriteAllLines(Path.Combine(Folder, "binrc", "card.txt"), all)
-        File.WriteAllLines(Path.Combine(Folder, "card.txt"), all)
+        File.WriteAllLines(Path.Combine(Folder, "binrc", "card.txt"), lines)
+        File.WriteAllLines(Path.Combine(Folder, "card.txt"), lines)
         Environment.CurrentDirectory = Folder
     End Sub
 
@@ -20,40 +17,37 @@ Module Ui
         Return File.ReadAllLines(Path.Combine(Folder, If(of001, "binrc", ""), "card.txt")).Where(Function(l) l.StartsWith(kind)).ToArray()
     End Function
 
-    ''' <summary>Runs an action, closing every dialog that it opens, each after look(dialog); returns their captions.</summary>
+    ' Runs an action, closing each dialog that it opens after look(dialog); returns their captions.
     Function Closing(action As Action, Optional look As Action(Of Form) = Nothing) As List(Of String)
         Dim captions As New List(Of String)
-        Dim own As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(o) Not own.Contains(o) AndAlso o.Modal AndAlso o.Visible).ToList()
-                                   captions.Add(f.Text)
-                                   If look IsNot Nothing Then look(f)
-                                   f.Close()
-                               Next
-                           End Sub
-        t.Start()
-        Try
+        Using t As New Timer With {.Interval = 300, .Enabled = True}
+            AddHandler t.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Modal AndAlso o.Visible).ToList()
+                                       captions.Add(f.Text)
+                                       look?.Invoke(f)
+                                       f.Close()
+                                   Next
+                               End Sub
             action()
-        Finally
-            t.Dispose()
-        End Try
+        End Using
         Return captions
     End Function
 
-    ''' <summary>Raises a control's event as the user's action would, through its protected On method.</summary>
+    ' Raises a control's event through its protected On method, as the user's action does.
     Sub Raise(c As Control, method As String, e As EventArgs)
         c.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
     End Sub
 
-    Function Drag(text As String) As DragEventArgs
-        Return New DragEventArgs(New DataObject(DataFormats.StringFormat, text), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
-    End Function
+    Sub Drop(block As Control, text As String)
+        Raise(block, "OnDragDrop", New DragEventArgs(New DataObject(text), 0, 0, 0, DragDropEffects.All, DragDropEffects.All))
+    End Sub
 
-    ''' <summary>Shows 001's Main on its Eyefinity tab, where the user identifies and groups the screens.</summary>
-    Function Started(f As RX580L9.Main) As RX580L9.Main
+    ' Shows 001's Main on the card, at the tab of the job (2: Eyefinity).
+    Function Started(card() As String, Optional tab As Integer = 2) As RX580L9.Main
+        WriteCard(card)
+        Dim f As New RX580L9.Main()
         f.Show()
-        f.TabControl1.SelectedTab = f.TabPage2
+        f.TabControl1.SelectedIndex = tab
         Return f
     End Function
 
