@@ -113,5 +113,19 @@ Public Class MainTests
             Pump(Function() f.lb_screenlist.Items.Count = 1, 5)
             Assert.Equal(1, f.lb_screenlist.Items.Count)
         End Using
+        ' More than three displays end the program, as at start (Child.vb).
+        Using p = Process.Start(Path.Combine(Folder, "Tests.exe"), "four")
+            Assert.True(p.WaitForExit(60000))
+            Assert.Equal(0, p.ExitCode)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Identify_forms_size_the_numbers_to_the_smaller_of_column_width_and_height()
+        For Each f As Form In {New ScreenA With {.Screen_W = 1280, .Screen_H = 720}, New ScreenB With {.Screen_W = 1280, .Screen_H = 720}, New ScreenC With {.Screen_W = 1280, .Screen_H = 720}}
+            f.Show()
+            Assert.Equal(200.0F, f.Controls("lb_3").Font.Size)
+            f.Dispose()
+        Next
     End Sub
 End Class

@@ -250,7 +250,7 @@ Public Class Main
         Dim i As Integer
         len_reso = 0
         AMDList_file()
-        ' Any exception ends the loop without a message and leaves OverDel_file.txt on disk.
+        ' Any exception ends the loop and is shown; OverDel_file.txt may stay on disk.
         Try
             For j = 0 To AMDList_Len - 1
                 ' Copies the first 21 of the entry's 22 lines (offsets 0..20) into sArray(0..20);
@@ -281,6 +281,7 @@ Public Class Main
             Next
             IO.File.Delete(Str_MainPath & "\binrc\OverDel_file.txt")
         Catch ex As Exception
+            MessageBox.Show(ex.Message, w9)
         End Try
     End Sub
 
@@ -1112,8 +1113,12 @@ Public Class Main
                    Screen_Height(i) <> Compare_Scr_height(i) Then
 
                     ' AMDGet_file ends the program on a tool timeout or a missing output file, so
-                    ' a failed rescan closes the application.
+                    ' a failed rescan closes the application. More than three screens end it as
+                    ' in Main_Load.
                     AMDGet_file()
+                    If AMDScreen_Len > 3 Then
+                        End
+                    End If
                     ScreenConf()  'Scan screen conf
                     GetArrange()
                     AMD_ScreenConf()

@@ -17,9 +17,10 @@ Public Class ScreenA
         Dim Ave As Integer : Ave = Screen_W / 3
 
         Dim MainH As Integer
-        If Ave > Screen_H Then MainH = Screen_H Else MainH = Screen_W
+        If Ave > Screen_H Then MainH = Screen_H Else MainH = Ave
 
-        ' For 1920x1080, Ave 640 is not above 1080, so MainH is 1920 and the fonts use 320 points.
+        ' MainH is the smaller of the column width and the height: for 1920x1080 it is 640, so the
+        ' fonts use 200 points.
         If MainH < 800 Then
             lb_3.Font = New System.Drawing.Font("Microsoft YaHei", 200.0!, System.Drawing.FontStyle.Bold)
             lb_2.Font = New System.Drawing.Font("Microsoft YaHei", 200.0!, System.Drawing.FontStyle.Bold)

@@ -310,10 +310,11 @@ skip_del:
 
         ' Each output block in the tool's output is 13 lines, and the last block has no trailing
         ' line, hence the +1. For example, 38 lines gives 39/13 = 3. Integer assignment rounds the
-        ' quotient, and the arrays hold three slots, so at most three blocks fit.
+        ' quotient. The arrays hold three slots, so at most three blocks are read, and bt1_Click
+        ' refuses any other count.
         n_get = (con_file + 1) / 13
 
-        For int_i = 0 To n_get - 1
+        For int_i = 0 To Math.Min(n_get, 3) - 1
             int_j = int_i * 13
 
             length = str_get(int_j).Length
