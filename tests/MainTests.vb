@@ -87,10 +87,7 @@ Public Class MainTests
     <Fact>
     Public Sub Grouping_hands_the_tool_the_displays_in_block_order()
         ' The job ends the program with End, so it runs in a process of its own (Child.vb).
-        Using p = Process.Start(Path.Combine(Folder, "Tests.exe"))
-            Assert.True(p.WaitForExit(60000))
-            Assert.Equal(0, p.ExitCode)
-        End Using
+        EndsInItsOwnProcess()
         Pump(Function() CardLines("group").Any(), 20)
         Assert.Equal({"group 0 1 3 4,8,0"}, CardLines("group"))
     End Sub
@@ -114,10 +111,7 @@ Public Class MainTests
             Assert.Equal(1, f.lb_screenlist.Items.Count)
         End Using
         ' More than three displays end the program, as at start (Child.vb).
-        Using p = Process.Start(Path.Combine(Folder, "Tests.exe"), "four")
-            Assert.True(p.WaitForExit(60000))
-            Assert.Equal(0, p.ExitCode)
-        End Using
+        EndsInItsOwnProcess("four")
     End Sub
 
     <Fact>

@@ -51,6 +51,14 @@ Module Ui
         Return f
     End Function
 
+    ' Runs Tests.exe (Child.vb) as its own process and checks that it ended through End.
+    Sub EndsInItsOwnProcess(Optional args As String = "")
+        Using p = Process.Start(Path.Combine(Folder, "Tests.exe"), args)
+            Assert.True(p.WaitForExit(60000))
+            Assert.Equal(0, p.ExitCode)
+        End Using
+    End Sub
+
     Sub Pump(done As Func(Of Boolean), seconds As Integer)
         Dim limit As Date = Date.Now.AddSeconds(seconds)
         While Not done() AndAlso Date.Now < limit
