@@ -65,11 +65,9 @@ Public Class Main
     Public Str_MainPath As String
 
     Private Sub Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim Strb As String = ""
         ' CodeBase is a URI. Its LocalPath is the absolute path of the .exe, on Windows
         ' ("C:\dir\RX580L9.exe") and under Mono ("/dir/RX580L9.exe") alike.
-        Strb = Path.GetDirectoryName(New Uri(Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase).LocalPath)
-        Str_MainPath = Strb
+        Str_MainPath = Path.GetDirectoryName(New Uri(Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase).LocalPath)
         LabBlock1.BorderStyle = BorderStyle.None
         LabBlock1.Text = ""
         LabBlock2.BorderStyle = BorderStyle.None
@@ -688,7 +686,7 @@ Public Class Main
         Dim str_len As Integer
         Dim screen_case As Integer
         Dim i As Integer
-        Dim adap_num As Integer
+        Dim line_len As Integer
         Dim myProc As New Process
         Dim myStartInfo As New ProcessStartInfo
         Dim dif_data As Integer
@@ -717,30 +715,30 @@ Public Class Main
         AMDScreen_Len = 0
         For i = 0 To (screen_case - 1)
             dif_data = i * 13
-            adap_num = AMDGet_STR(dif_data + 8).Length
-            Dim bb As Integer
+            line_len = AMDGet_STR(dif_data + 8).Length
+            Dim orient As Integer
             ' Every line holds a 16-character label followed by the value. A line shorter than 16
             ' characters, or a non-numeric value, throws here. A value of -1 at offset 8 drops the
             ' record.
-            bb = CInt(AMDGet_STR(dif_data + 8).Substring(16, adap_num - 16))
-            If bb <> -1 Then
-                adap_num = AMDGet_STR(dif_data).Length
+            orient = CInt(AMDGet_STR(dif_data + 8).Substring(16, line_len - 16))
+            If orient <> -1 Then
+                line_len = AMDGet_STR(dif_data).Length
                 ' Values are stored at the next free slot, AMDScreen_Len, so the kept records
                 ' fill slots 0..AMDScreen_Len-1 with no gap where a record was dropped. Offsets
                 ' used: 0 adapter, 1 display, 2 width, 3 height, 6 X, 7 Y, 8 orientation.
-                AMD_Adapindx(AMDScreen_Len) = CInt(AMDGet_STR(dif_data).Substring(16, adap_num - 16))
-                adap_num = AMDGet_STR(dif_data + 1).Length
-                AMD_Disindex(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 1).Substring(16, adap_num - 16))
-                adap_num = AMDGet_STR(dif_data + 2).Length
-                AMD_Width(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 2).Substring(16, adap_num - 16))
-                adap_num = AMDGet_STR(dif_data + 3).Length
-                AMD_Height(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 3).Substring(16, adap_num - 16))
-                adap_num = AMDGet_STR(dif_data + 6).Length
-                AMD_Xpos(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 6).Substring(16, adap_num - 16))
-                adap_num = AMDGet_STR(dif_data + 7).Length
-                AMD_Ypos(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 7).Substring(16, adap_num - 16))
-                adap_num = AMDGet_STR(dif_data + 8).Length
-                AMD_Orient(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 8).Substring(16, adap_num - 16))
+                AMD_Adapindx(AMDScreen_Len) = CInt(AMDGet_STR(dif_data).Substring(16, line_len - 16))
+                line_len = AMDGet_STR(dif_data + 1).Length
+                AMD_Disindex(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 1).Substring(16, line_len - 16))
+                line_len = AMDGet_STR(dif_data + 2).Length
+                AMD_Width(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 2).Substring(16, line_len - 16))
+                line_len = AMDGet_STR(dif_data + 3).Length
+                AMD_Height(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 3).Substring(16, line_len - 16))
+                line_len = AMDGet_STR(dif_data + 6).Length
+                AMD_Xpos(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 6).Substring(16, line_len - 16))
+                line_len = AMDGet_STR(dif_data + 7).Length
+                AMD_Ypos(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 7).Substring(16, line_len - 16))
+                line_len = AMDGet_STR(dif_data + 8).Length
+                AMD_Orient(AMDScreen_Len) = CInt(AMDGet_STR(dif_data + 8).Substring(16, line_len - 16))
                 AMDScreen_Len = AMDScreen_Len + 1
             End If
 
@@ -785,7 +783,7 @@ Public Class Main
             IO.File.Delete(Str_MainPath & "\binrc\binfo.txt")
         End If
 
-        Dim Gpu_Conut As Integer
+        Dim Gpu_Count As Integer
         Dim myProc As New Process
         Dim myStartInfo As New ProcessStartInfo
 
@@ -809,8 +807,8 @@ Public Class Main
         str_len = AMDChk_STR.Length
         ' The records here are 6 lines apart, and the last one is one line short. An empty file
         ' gives 1 / 6 -> 0 and ends the program; 2 lines give 0.5, which also rounds to 0.
-        Gpu_Conut = (str_len + 1) / 6
-        If Gpu_Conut = 0 Then
+        Gpu_Count = (str_len + 1) / 6
+        If Gpu_Count = 0 Then
             MessageBox.Show(w8 & "(A)", w7)
             End
         End If
@@ -981,21 +979,21 @@ Public Class Main
 
     End Sub
 
-    Public Function Show_dis(moni_num As Integer, count As Integer) As Integer
+    Public Function Show_dis(moni_num As Integer, screen_index As Integer) As Integer
         Select Case moni_num
             Case 1
                 Screen1.StartPosition = FormStartPosition.Manual
-                Screen1.Location = New System.Drawing.Point(Screen_Xpos(count), Screen_Ypos(count))
+                Screen1.Location = New System.Drawing.Point(Screen_Xpos(screen_index), Screen_Ypos(screen_index))
                 Screen1.BackgroundImageLayout = ImageLayout.Stretch
                 Screen1.Show()
             Case 2
                 Screen2.StartPosition = FormStartPosition.Manual
-                Screen2.Location = New System.Drawing.Point(Screen_Xpos(count), Screen_Ypos(count))
+                Screen2.Location = New System.Drawing.Point(Screen_Xpos(screen_index), Screen_Ypos(screen_index))
                 Screen2.BackgroundImageLayout = ImageLayout.Stretch
                 Screen2.Show()
             Case 3
                 Screen3.StartPosition = FormStartPosition.Manual
-                Screen3.Location = New System.Drawing.Point(Screen_Xpos(count), Screen_Ypos(count))
+                Screen3.Location = New System.Drawing.Point(Screen_Xpos(screen_index), Screen_Ypos(screen_index))
                 Screen3.BackgroundImageLayout = ImageLayout.Stretch
                 Screen3.Show()
         End Select
@@ -1013,8 +1011,8 @@ Public Class Main
         Dim disp_x As Integer
         Dim i As Integer
         Dim f As Integer
-        Dim Screen_tank() As Integer = {1, 1, 1}
-        Dim Screen_tank2() As Integer = {1, 1, 1}
+        Dim Screen_rank() As Integer = {1, 1, 1}
+        Dim AMD_rank() As Integer = {1, 1, 1}
         ' Seven fields by three screens; the second index is the screen slot 0..2.
         Dim scr(6, 2) As Integer
 
@@ -1025,11 +1023,11 @@ Public Class Main
             disp_x = Screen_Xpos(i)
             For f = 0 To AMDScreen_Len - 1
                 If disp_x > Screen_Xpos(f) Then
-                    Screen_tank(i) = (Screen_tank(i) + 1)
+                    Screen_rank(i) = (Screen_rank(i) + 1)
                 ElseIf (disp_x = Screen_Xpos(f)) Then
                     If (f <> i) Then
                         If (Screen_Ypos(i) > Screen_Ypos(f)) Then
-                            Screen_tank(i) = (Screen_tank(i) + 1)
+                            Screen_rank(i) = (Screen_rank(i) + 1)
                         End If
                     End If
                 End If
@@ -1039,11 +1037,11 @@ Public Class Main
             disp_x = AMD_Xpos(i)
             For f = 0 To AMDScreen_Len - 1
                 If disp_x > AMD_Xpos(f) Then
-                    Screen_tank2(i) = (Screen_tank2(i) + 1)
+                    AMD_rank(i) = (AMD_rank(i) + 1)
                 ElseIf (disp_x = AMD_Xpos(f)) Then
                     If (f <> i) Then
                         If (AMD_Ypos(i) > AMD_Ypos(f)) Then
-                            Screen_tank2(i) = (Screen_tank2(i) + 1)
+                            AMD_rank(i) = (AMD_rank(i) + 1)
                         End If
                     End If
                 End If
@@ -1055,7 +1053,7 @@ Public Class Main
         ' equal X and Y share a rank, and the last match wins. A slot with no match gets zeros.
         For i = 0 To AMDScreen_Len - 1
             For f = 0 To AMDScreen_Len - 1
-                If (Screen_tank2(f) = Screen_tank(i)) Then
+                If (AMD_rank(f) = Screen_rank(i)) Then
                     scr(0, i) = AMD_Xpos(f)
                     scr(1, i) = AMD_Ypos(f)
                     scr(2, i) = AMD_Width(f)
@@ -1086,18 +1084,18 @@ Public Class Main
     ''' </summary>
     Private Sub Tmr_refresh_Tick(sender As Object, e As EventArgs) Handles Tmr_refresh.Tick
         Dim Screens() As Screen = Screen.AllScreens
-        Dim ComPare_Screenlen As Integer
+        Dim Compare_Screenlen As Integer
         Dim Compare_Scr_XPos() As Integer = {3, 3, 3, 3, 3, 3}
         Dim Compare_Scr_YPos() As Integer = {3, 3, 3, 3, 3, 3}
         Dim Compare_Scr_width() As Integer = {3, 3, 3, 3, 3, 3}
         Dim Compare_Scr_height() As Integer = {3, 3, 3, 3, 3, 3}
         Dim i As Integer
 
-        ComPare_Screenlen = Screens.Length
+        Compare_Screenlen = Screens.Length
         Try
             ' The compare arrays hold six entries. A seventh screen throws, the catch swallows it,
             ' and the tick changes nothing.
-            For i = 0 To ComPare_Screenlen - 1
+            For i = 0 To Compare_Screenlen - 1
                 Compare_Scr_XPos(i) = Screen.AllScreens(i).Bounds.X
                 Compare_Scr_YPos(i) = Screen.AllScreens(i).Bounds.Y
                 Compare_Scr_width(i) = Screen.AllScreens(i).Bounds.Width
@@ -1106,7 +1104,7 @@ Public Class Main
                 ' Any change in count, position or size triggers a full rescan in the same order
                 ' as Main_Load, which also clears the user's grid. A change in count is only seen
                 ' when at least one screen exists.
-                If ComPare_Screenlen <> ScreenLen OrElse _
+                If Compare_Screenlen <> ScreenLen OrElse _
                    Screen_Xpos(i) <> Compare_Scr_XPos(i) OrElse _
                    Screen_Ypos(i) <> Compare_Scr_YPos(i) OrElse _
                    Screen_Width(i) <> Compare_Scr_width(i) OrElse _
