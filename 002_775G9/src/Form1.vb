@@ -283,7 +283,7 @@ skip_del:
         Dim con_file As Integer
         Dim int_i As Integer
         Dim int_j As Integer
-        Dim length As Object
+        Dim length As Integer
         Dim proc As New Process
 
         If My.Computer.FileSystem.FileExists("GET_f.txt") = True Then
